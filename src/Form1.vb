@@ -381,14 +381,14 @@ ExitPlot:
             If bUnique(iList) = True Then
                 If Len(sSheetData(iList)) > 0 Then
                     lblFileName.Text = sSheetData(iList)
-                    If SendToPloter(sSelectedPlotter, sSheetData(iList)) Then
+                    If SendToPloter(sSelectedPlotter, sRegularPath & sSheetData(iList)) Then
                         iCountSent = iCountSent + 1
                     Else
                         iCountSkipped = iCountSkipped + 1
                     End If
                 Else
                     ' Color red the cells that can not be used because are not contain file name
-                    cExcel.ColorInterior(iList, (txtReadLookUpColumn.Text), 3)
+                    cExcel.ColorInterior(iList + CInt(txtReadStartAtRow.Text) - 1, (txtReadLookUpColumn.Text), 3)
                     ' A blank cell among the unique rows counts as skipped, the same as a file
                     ' that could not be sent.
                     iCountSkipped = iCountSkipped + 1
@@ -485,7 +485,7 @@ ExitSearch:
     End Sub
     Private Sub RecursiveSearch(ByVal sPath As String, ByVal strPattern As String, ByRef sAllFileNames As String())
 
-        Dim oFileInfoEx As clsFileInfoEx
+        Dim oFileInfoEx As FileInfoEx
         Dim oFileInfo As System.IO.FileInfo
 
         Dim sDir As String()
@@ -512,7 +512,7 @@ ExitSearch:
 
             'Add file names found in the current directory
             For Each sFilFound In sFile
-                oFileInfoEx = New clsFileInfoEx(sFilFound) 'Instantiate the class clsFileInfoEx 
+                oFileInfoEx = New FileInfoEx(sFilFound) 'Instantiate the class FileInfoEx 
                 oFileInfo = oFileInfoEx.FileInfo
 
                 ' Adjust the size of the array prior adding new name that was discovered

@@ -46,7 +46,7 @@ Public Class RegistrationForm
             ' version reads a different setting. The key is stored as typed, not decoded.
             SaveSetting(SymmCrypto.e(My.Application.Info.AssemblyName & My.Application.Info.Version.Major.ToString, chi), "position", "lk", LicenseKeyBox.Text)
             MsgBox("License key validated successfully! Thank you.")
-            Form1.btnr.Visible = False
+            Form1.RegisterButton.Visible = False
             Me.Close()
         Else
             MsgBox("Validation failed! Please contact sales@vendor.example for help.")

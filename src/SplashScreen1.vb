@@ -1,0 +1,17 @@
+''' <summary>
+''' Shown at start on its own thread; its timer closes it after about two seconds.
+''' </summary>
+Public Class SplashScreen1
+
+    Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ApplicationTitle.Text = My.Application.Info.Title
+        Version.Text = "Version " & My.Application.Info.Version.Major.ToString & "." & My.Application.Info.Version.Minor.ToString & "." & My.Application.Info.Version.Build.ToString
+    End Sub
+
+    ' The timer is left running: under Mono a Close made while another modal dialog runs can be
+    ' lost, and the next tick closes the splash then.
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Me.Close()
+    End Sub
+
+End Class
