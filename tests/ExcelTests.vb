@@ -62,8 +62,8 @@ Public Class ExcelTests
     <Fact>
     Public Sub ListedFilesPrintOnceAndBlankCellsAreMarkedRed()
         Using ui As New Ui()
-            Dim sA As String = ui.MakeFile("files\a.plt")
-            Dim sB As String = ui.MakeFile("files\b.plt")
+            Dim sA As String = ui.MakeFile("files/a.plt")
+            Dim sB As String = ui.MakeFile("files/b.plt")
             Dim sList As String = MakeWorkbook(ui, "list.xlsx", sA, sB, sA, Nothing, Path.Combine(ui.Folder, "missing.plt"))
             ui.Answer = Function(d) ChooseWorkbook(d, "list.xlsx")
             ui.Run(Sub(f) SendList(f, f.optFileLocationInExcel))
@@ -80,8 +80,8 @@ Public Class ExcelTests
     <Fact>
     Public Sub BareNamesPrintFromTheChosenFolder()
         Using ui As New Ui()
-            Dim sFiles As String = Path.GetDirectoryName(ui.MakeFile("files\a.plt"))
-            ui.MakeFile("files\b.plt")
+            Dim sFiles As String = Path.GetDirectoryName(ui.MakeFile("files/a.plt"))
+            ui.MakeFile("files/b.plt")
             MakeWorkbook(ui, "names.xlsx", "a.plt", "b.plt")
             ui.Answer = Function(d) ChooseWorkbook(d, "names.xlsx") OrElse Ui.ChooseFolder(d, sFiles)
             ui.Run(Sub(f)

@@ -5,8 +5,8 @@ Public Class PrintTests
     <Fact>
     Public Sub DroppedFilesPrintOncePerCopyAndFoldersAreSkipped()
         Using ui As New Ui()
-            Dim sA As String = ui.MakeFile("in\a.plt")
-            Dim sB As String = ui.MakeFile("in\b.prn")
+            Dim sA As String = ui.MakeFile("in/a.plt")
+            Dim sB As String = ui.MakeFile("in/b.prn")
             ui.Run(Sub(f)
                        f.lstPlotDevices.SelectedItem = "Plotter1"
                        f.TabControl1.SelectedIndex = 0
@@ -29,9 +29,9 @@ Public Class PrintTests
     <Fact>
     Public Sub SelectedFolderListsPlotFilesOfItsSubfoldersAndSendPrintsThem()
         Using ui As New Ui()
-            ui.MakeFile("plots\a.plt")
-            ui.MakeFile("plots\sub\b.pdf")
-            ui.MakeFile("plots\c.txt")
+            ui.MakeFile("plots/a.plt")
+            ui.MakeFile("plots/sub/b.pdf")
+            ui.MakeFile("plots/c.txt")
             ui.Answer = Function(d) Ui.ChooseFolder(d, Path.Combine(ui.Folder, "plots"))
             ui.Run(Sub(f)
                        f.lstPlotDevices.SelectedItem = "Plotter1"

@@ -5,7 +5,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartRestoresWhatTheLastSendAndExitSaved()
         Using ui As New Ui()
-            Dim sFolder As String = Path.GetDirectoryName(ui.MakeFile("list\a.plt"))
+            Dim sFolder As String = Path.GetDirectoryName(ui.MakeFile("list/a.plt"))
             ui.Answer = Function(d) Ui.ChooseFolder(d, sFolder)
             ui.Run(Sub(f)
                        Assert.Contains("RegistrationForm", ui.Seen)
