@@ -1,11 +1,9 @@
+' Stand-in for CDO's Message object (ProgId "CDO.Message"), for running Print File Manager where
+' there is no CDO. Send writes the message (To, Subject, body) as a file into the outbox folder,
+' named by the environment variable PFM_OUTBOX (default: outbox in the working folder).
 Imports System.IO
 Imports System.Runtime.InteropServices
 
-''' <summary>
-''' Stand-in for CDO's Message object (ProgId "CDO.Message"), for running Print File Manager where
-''' there is no CDO. Send writes the message (To, Subject, body) as a file into the outbox folder,
-''' named by the environment variable PFM_OUTBOX (default: outbox in the working folder).
-''' </summary>
 <ProgId("CDO.Message")>
 Public Class CdoMessage
     Public Property [To] As String

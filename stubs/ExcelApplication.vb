@@ -1,13 +1,11 @@
+' Stand-in for Excel's Application object (ProgId "Excel.Application"), for running Print File
+' Manager where there is no Excel. Its open workbooks are the .xlsx files of the folder named by
+' the environment variable PFM_EXCEL (default: the working folder), read and written with
+' ClosedXML. Only the members that the program calls are here.
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports ClosedXML.Excel
 
-''' <summary>
-''' Stand-in for Excel's Application object (ProgId "Excel.Application"), for running Print File
-''' Manager where there is no Excel. Its open workbooks are the .xlsx files of the folder named by
-''' the environment variable PFM_EXCEL (default: the working folder), read and written with
-''' ClosedXML. Only the members that the program calls are here.
-''' </summary>
 <ProgId("Excel.Application")>
 Public Class ExcelApplication
     Public Property Visible As Boolean
