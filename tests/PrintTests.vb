@@ -27,6 +27,24 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub CancelDuringSendStopsTheRun()
+        Using ui As New Ui()
+            Dim files As String() = {ui.MakeFile("a.plt"), ui.MakeFile("b.plt"), ui.MakeFile("c.plt")}
+            ui.Run(Sub(f)
+                       f.lstPlotDevices.SelectedItem = "Plotter1"
+                       f.TabControl1.SelectedIndex = 0
+                       f.lstDragDrop.Items.AddRange(files)
+                       ' Once the first file shows as being sent, the button reading Cancel is clicked.
+                       AddHandler f.lblFileName.TextChanged, Sub() If f.btnExit.Text = "Cancel" Then f.BeginInvoke(New MethodInvoker(AddressOf f.btnExit.PerformClick))
+                       f.btnPlot.PerformClick()
+                       Assert.Equal("Exit", f.btnExit.Text)
+                   End Sub)
+            Assert.Equal({"Finished processing: 1 files" & vbLf & "Skipped: 0"}, ui.Messages)
+            Assert.Equal({"Plotter1/00001-a.plt"}, ui.Spooled())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SelectedFolderListsPlotFilesOfItsSubfoldersAndSendPrintsThem()
         Using ui As New Ui()
             ui.MakeFile("plots/a.plt")

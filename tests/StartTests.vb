@@ -41,6 +41,8 @@ Public Class StartTests
                        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(o) TypeOf o Is SplashScreen1)
                        Assert.True(f.Enabled)
                    End Sub)
+            ' The registration dialog is closed at once, before the splash's timer closes it.
+            Assert.True(ui.EnabledBesideSplash, "The splash disabled the main window.")
         End Using
     End Sub
 

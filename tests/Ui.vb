@@ -18,6 +18,8 @@ Friend Class Ui
     ' Answers a dialog other than a message box; message boxes get OK unless it answers them.
     Public Answer As Func(Of Form, Boolean) = Function(f) False
     Private ReadOnly Handled As New HashSet(Of Form)
+    ' Whether the main form was enabled while the splash was still open after the form was made.
+    Public EnabledBesideSplash As Boolean
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
@@ -51,7 +53,10 @@ Friend Class Ui
                 Try
                     Dim oMain As Form1 = Print_File_Manager.My.MyProject.Forms.Form1
                     Dim dEnd As Date = Now.AddSeconds(20)
-                    Do Until oMain.Enabled And Not OpenForms().Any(Function(f) TypeOf f Is SplashScreen1)
+                    Do
+                        Dim bSplash As Boolean = OpenForms().Any(Function(f) TypeOf f Is SplashScreen1)
+                        If oMain.Enabled And Not bSplash Then Exit Do
+                        EnabledBesideSplash = EnabledBesideSplash Or (oMain.Enabled And bSplash)
                         Assert.True(Now < dEnd, "The splash screen did not close.")
                         Application.DoEvents()
                         Thread.Sleep(20)
