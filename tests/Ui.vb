@@ -56,7 +56,7 @@ Friend Class Ui
                     Do
                         Dim bSplash As Boolean = OpenForms().Any(Function(f) TypeOf f Is SplashScreen1)
                         If oMain.Enabled And Not bSplash Then Exit Do
-                        EnabledBesideSplash = EnabledBesideSplash Or (oMain.Enabled And bSplash)
+                        EnabledBesideSplash = EnabledBesideSplash Or oMain.Enabled
                         Assert.True(Now < dEnd, "The splash screen did not close.")
                         Application.DoEvents()
                         Thread.Sleep(20)
