@@ -77,19 +77,21 @@ Class clsError
             End If
 
             If Len(Subject) > 0 Then
-                sShell = sShell & "?subject=" & Subject
+                sShell = sShell & "?subject=" & Uri.EscapeDataString(Subject)
             End If
             If Len(Body) > 0 Then
                 ' The first query field needs "?" and later ones "&", e.g.
-                ' mailto:x?subject=S&body=B, or mailto:x?body=B without a subject.
+                ' mailto:x?subject=S&body=B, or mailto:x?body=B without a subject. Both values are
+                ' percent-encoded, so spaces, "&" and line breaks reach the mail client intact.
                 sShell = sShell & IIf(Subject = "", "?", "&")
-                sShell = sShell & "body=" & Body
+                sShell = sShell & "body=" & Uri.EscapeDataString(Body)
             End If
 
             RetVal = ShellExecute(hwnd, "open", sShell, vbNullString, _
                                  vbNullString, SW_SHOW)
 
-            Return RetVal
+            ' ShellExecute answers a value above 32 on success and an error code otherwise.
+            Return RetVal > 32
 
         Catch ex As Exception
             Return False

@@ -116,7 +116,7 @@ Public Class PrintTests
             Assert.Contains("Description: System.InvalidCastException", sMessage)
             Assert.EndsWith(vbCrLf & "click_au" & vbCrLf & "1", sMessage)
             Dim sLine As String = File.ReadAllLines(Path.Combine(outbox, "shell.log")).Single()
-            Assert.StartsWith("open mailto:support@vendor.example?subject=Unexpected error, ", sLine)
+            Assert.StartsWith("open mailto:support@vendor.example?subject=Unexpected%20error%2C%20", sLine)
             Assert.EndsWith("%0D%0Aclick_ma%0D%0A1", sLine)
         End Using
     End Sub

@@ -46,8 +46,8 @@ Public Class TrialTests
             Assert.StartsWith("To: sales@vendor.example" & vbCrLf & "Subject: License key request, ", sMessage)
             Assert.EndsWith(vbCrLf & vbCrLf & sCode & vbCrLf & " click_au" & vbCrLf & "0", sMessage)
             Dim sLine As String = File.ReadAllLines(Path.Combine(outbox, "shell.log"))(0)
-            Assert.StartsWith("open mailto:sales@vendor.example?subject=License key request, ", sLine)
-            Assert.EndsWith("&body=" & sCode & "%0D%0A click_ma%0D%0A0", sLine)
+            Assert.StartsWith("open mailto:sales@vendor.example?subject=License%20key%20request%2C%20", sLine)
+            Assert.EndsWith("&body=" & sCode & "%0D%0A%20click_ma%0D%0A0", sLine)
         End Using
     End Sub
 
