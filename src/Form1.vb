@@ -422,6 +422,9 @@ ExitPlot:
         'If a new folder has been seleted in the FolderbrowserDialog then set sFolder to that folder
         If DR <> Windows.Forms.DialogResult.Cancel Then
             sPlotSpecifiedFolder = FolderBrowserDialog1.SelectedPath
+            ' The new folder's files replace those listed before.
+            lstSpecifiedFolder.Items.Clear()
+            lblSpecifyFolderTotalFiles.Text = "Total: 0"
             ' Add "\" in case it's not added
             If Mid(sPlotSpecifiedFolder, Len(sPlotSpecifiedFolder), 1) <> "\" Then
                 sPlotSpecifiedFolder = FolderBrowserDialog1.SelectedPath & "\"
@@ -448,6 +451,8 @@ ExitPlot:
             lblSpecifyFolderTotalFiles.Text = "Total: " & lstSpecifiedFolder.Items.Count.ToString
         End If
 ExitSearch:
+        ' A Cancel during the search must not stop the next Send.
+        bCancel = False
         btnExit.Text = "Exit"
         EnableInterface()
     End Sub
@@ -496,7 +501,7 @@ ExitSearch:
 
         Application.DoEvents()
         ' Cancel is checked once per folder, so a search stops at the next folder it enters. The
-        ' flag is not reset here; btnChangeFolder_Click clears it before searching.
+        ' flag is not reset here; btnChangeFolder_Click clears it before and after searching.
         If bCancel Then
             Exit Sub
         End If

@@ -50,9 +50,14 @@ Public Class PrintTests
             ui.MakeFile("plots/a.plt")
             ui.MakeFile("plots/sub/b.pdf")
             ui.MakeFile("plots/c.txt")
-            ui.Answer = Function(d) Ui.ChooseFolder(d, Path.Combine(ui.Folder, "plots"))
+            ui.MakeFile("old/x.plt")
+            Dim sFolder As String = "old"
+            ui.Answer = Function(d) Ui.ChooseFolder(d, Path.Combine(ui.Folder, sFolder))
             ui.Run(Sub(f)
                        f.lstPlotDevices.SelectedItem = "Plotter1"
+                       f.btnSelectFolder.PerformClick()
+                       ' Choosing another folder replaces the files listed from the first.
+                       sFolder = "plots"
                        f.btnSelectFolder.PerformClick()
                        Assert.Equal("Total: 2", f.lblSpecifyFolderTotalFiles.Text)
                        f.btnPlot.PerformClick()
