@@ -319,7 +319,6 @@ ExitPlot:
         Dim bRet As Boolean
         Dim sRegularPath As String
         Dim sSheetData() As String
-        Dim iRows As Integer
         Dim bUnique() As Boolean
         Dim sFullFileName As String
         Dim iList As Integer
@@ -350,7 +349,7 @@ ExitPlot:
         ReDim bUnique(0)
 
         ' File lookup column
-        cExcel.ReadColumn((txtReadLookUpColumn.Text), sSheetData, CShort(txtReadStartAtRow.Text), 0)
+        cExcel.ReadColumn(txtReadLookUpColumn.Text, sSheetData, CShort(txtReadStartAtRow.Text), 0)
 
         ' Copies section
         UniqueValues.MarkUnique(sSheetData, bUnique)
@@ -388,7 +387,7 @@ ExitPlot:
                     End If
                 Else
                     ' Color red the cells that can not be used because are not contain file name
-                    cExcel.ColorInterior(iList + CInt(txtReadStartAtRow.Text) - 1, (txtReadLookUpColumn.Text), 3)
+                    cExcel.ColorInterior(iList + CInt(txtReadStartAtRow.Text) - 1, txtReadLookUpColumn.Text, 3)
                     ' A blank cell among the unique rows counts as skipped, the same as a file
                     ' that could not be sent.
                     iCountSkipped = iCountSkipped + 1
