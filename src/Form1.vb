@@ -587,14 +587,14 @@ ExitSearch:
     End Sub
     Private Sub lstDragDrop_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lstDragDrop.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-            Dim folders As String() = e.Data.GetData(DataFormats.FileDrop)
-            Dim folderIndex As Integer
+            Dim sDroppedPaths As String() = e.Data.GetData(DataFormats.FileDrop)
+            Dim iPath As Integer
 
             ' Every dropped path is added, including folders and duplicates. Folders are later
             ' counted as skipped.
-            For folderIndex = 0 To folders.Length - 1
-                lstDragDrop.Items.Add(folders(folderIndex))
-            Next folderIndex
+            For iPath = 0 To sDroppedPaths.Length - 1
+                lstDragDrop.Items.Add(sDroppedPaths(iPath))
+            Next iPath
             'Display total files in the lstWithFiles List
             lbllstDragDropTotalFiles.Text = "Total: " & lstDragDrop.Items.Count.ToString
         End If
