@@ -72,7 +72,7 @@ Class clsError
             sShell = sTo
             ' The prefix is added only when missing, so callers may pass either a bare address or
             ' a mailto URI.
-            If LCase(sShell).StartsWith("mailto:") = 0 Then
+            If Not LCase(sShell).StartsWith("mailto:") Then
                 sShell = "mailto:" & sShell
             End If
 
