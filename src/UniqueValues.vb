@@ -6,8 +6,6 @@ Module UniqueValues
    ''' </summary>
    Public Function DistinctStringArray(ByRef OrigArray As String()) As String()
       Dim i As Integer
-      Dim ary As String()
-      Dim col As Collection = New Collection()
       Dim results As String()
       Dim resultCol As ArrayList = New ArrayList()
 
@@ -27,9 +25,7 @@ Module UniqueValues
          results(i) = CType(resultCol.Item(i), String)
       Next
 
-      ary = results
-
-      DistinctStringArray = ary
+      DistinctStringArray = results
 
    End Function
 
